@@ -98,9 +98,9 @@ Public Class FormSetting
             '初回は表示しない
             Me.Visible = False
 
-            ' Opened once in Load and closed only in MenuItemExit_Click. The Catch blocks of the
-            ' hotkey and capture code write through it.
-            writer = New System.IO.StreamWriter("c:\log.txt")
+            ' Opened once in Load, in the user's own data folder, and closed only in
+            ' MenuItemExit_Click. The Catch blocks of the hotkey and capture code write through it.
+            writer = New System.IO.StreamWriter(Application.LocalUserAppDataPath + "\log.txt")
 
         Catch ex As Exception
             ShowErrorMessage(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)

@@ -34,6 +34,12 @@ Public Class FormSettingTests
     End Sub
 
     <Test>
+    Public Sub StartOpensTheLogInTheUsersDataFolder()
+        form.Show()
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(Application.LocalUserAppDataPath, "log.txt")))
+    End Sub
+
+    <Test>
     Public Sub FileNameJoinsFolderPrefixDateTimeAndPaddedIndex()
         form.TextBoxSaveFolder.Text = "shots"
         form.TextBoxSaveFileName.Text = "ss"
