@@ -81,6 +81,7 @@ Public Class FormSetting
                 MessageBox.Show(My.Application.Info.Title + "は既に起動しています。" + vbCrLf + _
                             "二重起動する事はできません。", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Application.Exit()
+                Exit Sub
             End If
 
             '作成した関数でホットキーIDをゲット
@@ -99,8 +100,10 @@ Public Class FormSetting
             Me.Visible = False
 
             ' Opened once in Load, in the user's own data folder, and closed only in
-            ' MenuItemExit_Click. The Catch blocks of the hotkey and capture code write through it.
+            ' MenuItemExit_Click. The Catch blocks of the hotkey and capture code write through it,
+            ' at once, so that no line is lost when the program ends another way.
             writer = New System.IO.StreamWriter(Application.LocalUserAppDataPath + "\log.txt")
+            writer.AutoFlush = True
 
         Catch ex As Exception
             ShowErrorMessage(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
@@ -274,6 +277,7 @@ Public Class FormSetting
             Dim frmInfo As New FormInfo
             Beep()
             frmInfo.ShowDialog()
+            frmInfo.Dispose()
         Catch ex As Exception
             ShowErrorMessage(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
             Application.Exit()
@@ -436,6 +440,7 @@ Public Class FormSetting
 
             End If
         Catch ex As Exception
+            If imgSource IsNot Nothing Then imgSource.Dispose()
             writer.WriteLine(CStr(Now) + ":[3]" + System.Reflection.MethodBase.GetCurrentMethod.Name + " " + ex.Message + vbCrLf)
         End Try
 
