@@ -396,7 +396,7 @@ Public Class FormSetting
             ' of raising WM_HOTKEY again. They are registered again straight after.
             ResetGlobalHotKey()
             '「PrintScreen」キーをエミュレーションしてスクリーン画像をクリップボードに
-            SendKeys.SendInput(44)
+            SendKeys.SendInput(Keys.PrintScreen)
             SetGlobalHotKey()
             ' Lets queued messages run so the emulated keystroke can be handled before the
             ' clipboard is read. The capture replaces whatever the user had on the clipboard.

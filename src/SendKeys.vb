@@ -1,5 +1,5 @@
 ''' <summary>
-''' Emulates a key press for SaveScreenShotImage: SendInput(44) presses and releases the
+''' Emulates a key press for SaveScreenShotImage: SendInput(Keys.PrintScreen) presses and releases the
 ''' PrintScreen key (VK_SNAPSHOT), which copies the screen to the clipboard.
 ''' </summary>
 Public Class SendKeys
