@@ -48,8 +48,8 @@ Public Class FormSetting
 #Region "列挙型"
 
     ''' <summary>
-    ''' These values are what is stored in SettingSaveFileType and read back as 0, 1 and anything
-    ''' else in LoadSettingValue. Renumbering them changes the meaning of saved settings.
+    ''' These values are what is stored in SettingSaveFileType and read back in LoadSettingValue,
+    ''' where any other value means JPEG. Renumbering them changes the meaning of saved settings.
     ''' </summary>
     Public Enum intFileType As Integer
         BMP = 0
@@ -658,9 +658,9 @@ Public Class FormSetting
             End If
             TextBoxWaveFileName.Text = My.Settings.SettingSelectWaveFileName
             Select Case My.Settings.SettingSaveFileType
-                Case 0
+                Case intFileType.BMP
                     RadioButtonBMP.Checked = True
-                Case 1
+                Case intFileType.PNG
                     RadioButtonPNG.Checked = True
                 Case Else
                     RadioButtonJPEG.Checked = True
