@@ -601,11 +601,10 @@ Public Class FormSetting
     Private Sub AddIndexInitial()
         Try
             If CheckBoxAddIndex.Checked = True Then
-                ' The limit equals NumericUpDownIndexInitial.Maximum. Assigning a value above
-                ' Maximum would throw. When the limit is reached the counter stays put, this
-                ' message appears on every shot, and the same index is used again. Example:
-                ' 999999998 + 5 is refused.
-                If NumericUpDownIndexInitial.Value + NumericUpDownIndexIncrement.Value > 999999999 Then
+                ' Assigning a value above Maximum (999999999) would throw. When the limit is
+                ' reached the counter stays put, this message appears on every shot, and the same
+                ' index is used again. Example: 999999998 + 5 is refused.
+                If NumericUpDownIndexInitial.Value + NumericUpDownIndexIncrement.Value > NumericUpDownIndexInitial.Maximum Then
                     MessageBox.Show("インデックスが9桁を超えた為、カウントアップが行えません。", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     NumericUpDownIndexInitial.Value += NumericUpDownIndexIncrement.Value
