@@ -486,7 +486,6 @@ Public Class FormSetting
         ' and index 7 with 3 digits, PNG gives C:\Shots\ss_yyMMdd_HHmmss_007.png.
         Dim blnAddFlag As Boolean
         Dim strFileName As String
-        Dim intResult As Integer
 
         Try
             blnAddFlag = False
@@ -529,7 +528,7 @@ Public Class FormSetting
                 End If
                 ' The digit count only pads and never truncates. With "000", 7 becomes "007" but
                 ' 1234 stays "1234".
-                strFileName = strFileName + Format(NumericUpDownIndexInitial.Value, GetIndexStyle(NumericUpDownIndexDigit.Value)).ToString
+                strFileName = strFileName + Format(NumericUpDownIndexInitial.Value, GetIndexStyle(NumericUpDownIndexDigit.Value))
                 blnAddFlag = True
             End If
 
